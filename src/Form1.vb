@@ -24,27 +24,27 @@ Public Class Form1
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Dim sp1 As Object
-        sp1 = CreateObject("sapi.spvoice")
-        sp1.Speak("My name is Bram.")
+        Dim s As Object
+        s = CreateObject("sapi.spvoice")
+        s.Speak("My name is Bram.")
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim sp2 As Object
-        sp2 = CreateObject("sapi.spvoice")
-        sp2.Speak("My name is Oscar.")
+        Dim s As Object
+        s = CreateObject("sapi.spvoice")
+        s.Speak("My name is Oscar.")
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim s1 As Object
-        s1 = CreateObject("sapi.spvoice")
-        s1.Speak("My name is Mira.")
+        Dim s As Object
+        s = CreateObject("sapi.spvoice")
+        s.Speak("My name is Mira.")
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        Dim s3 As Object
-        s3 = CreateObject("sapi.spvoice")
-        s3.Speak("Fuck you!")
+        Dim s As Object
+        s = CreateObject("sapi.spvoice")
+        s.Speak("Fuck you!")
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
